@@ -32,6 +32,16 @@ Partial Public Class AddinModule
         AddinExpress.MSO.ADXAddinModule.ADXUnregister(t)
     End Sub
 
+    Private Sub AddinModule_AddinInitialize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.AddinInitialize
+        mysplashscreen = New bidSplashScreen()
+        mysplashscreen.Show()
+        mysplashscreen.Refresh()
+    End Sub
+
+    Private Sub AddinModule_AddinStartupComplete(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.AddinStartupComplete
+        mysplashscreen.Close()
+    End Sub
+
     Public Overrides Sub UninstallControls()
         MyBase.UninstallControls()
     End Sub
