@@ -234,7 +234,7 @@ Partial Public Class AddinModule
         End With
     End Sub
 
-    Private Sub pbSearchIt_Click(ByVal sender As System.Object) Handles pcmSearchIt.Click, pbSearchIt.Click, pcmspSearchIt.Click, pcmtcSearchIt.Click, pcmsySearchIt.Click, pptcmwaSearchIt.Click, pptcvSearchIt.Click, pptcpSearchIt.Click, pmmSearchIt.Click
+    Private Sub pbSearchIt_Click(ByVal sender As System.Object) Handles pcmSearchIt.Click, pbSearchIt.Click, pcmspSearchIt.Click, pcmtcSearchIt.Click, pcmsySearchIt.Click, pcmotSearchIt.Click, pptcmwaSearchIt.Click, pptcvSearchIt.Click, pptcpSearchIt.Click, pmmSearchIt.Click
         Dim selText As String = ""
         With PowerPointApp
             On Error Resume Next

@@ -193,7 +193,7 @@ Partial Class HideRowsDialog
         'Eq
         '
         Me.Eq.HeaderText = "Eq"
-        Me.Eq.Items.AddRange(New Object() {"=", ">", "<", ">=", "<=", "<>", "EXACT", "CONTAINS", "NOT EXACT", "NOT CONTAIN"})
+        Me.Eq.Items.AddRange(New Object() {"=", ">", "<", ">=", "<=", "<>", "EXACT", "CONTAINS", "NOT EXACT", "NOT CONTAINS"})
         Me.Eq.Name = "Eq"
         Me.Eq.Width = 75
         '

@@ -154,23 +154,23 @@ Public Class HideRowsDialog
 
                 Case "CONTAINS"
 
-                    buildEq = "NOT ISERR(SEARCH(" + Chr(34) + myVal + Chr(34) + ", " + Chr(34) + sCellVal + Chr(34) + "))"
+                    buildEq = "NOT(ISERR(SEARCH(" + myVal + ", " + Chr(34) + sCellVal + Chr(34) + ")))"
                 Case "NOT CONTAINS"
-                    buildEq = "ISERR(SEARCH(" + Chr(34) + myVal + Chr(34) + ", " + Chr(34) + sCellVal + Chr(34) + "))"
+                    buildEq = "ISERR(SEARCH(" + myVal + ", " + Chr(34) + sCellVal + Chr(34) + "))"
                 Case "EXACT"
-                    buildEq = "NOT ISERR(EXACT(" + Chr(34) + myVal + Chr(34) + ", " + Chr(34) + sCellVal + Chr(34) + "))"
+                    buildEq = "EXACT(" + myVal + ", " + Chr(34) + sCellVal + Chr(34) + ")"
 
                 Case "NOT EXACT"
-                    buildEq = "ISERR(EXACT(" + Chr(34) + myVal + Chr(34) + ", " + Chr(34) + sCellVal + Chr(34) + "))"
+                    buildEq = "NOT(EXACT(" + myVal + ", " + Chr(34) + sCellVal + Chr(34) + "))"
 
                 Case Else
                     If IsNumeric(sCellVal) = False AndAlso IsNumeric(myVal) = True Then
                         sCellVal = 0
                     End If
+                    buildEq += myVal
+                    buildEq += ")"
 
             End Select
-            buildEq += myVal
-            buildEq += ")"
         End If
 
     End Function
