@@ -1,0 +1,125 @@
+Imports System.IO
+Imports ClosedXML.Excel
+Imports NorvaBex
+Imports OfficeHost
+
+''' <summary>
+''' Joins the add-in to a host stand-in as the Office host does: registered, loaded by ProgId and
+''' connected, with the browser stand-in on PATH recording into a log of its own and the saved
+''' options kept in a folder of their own.
+''' </summary>
+Public Module Harness
+
+    Public ReadOnly BrowserLog As String = Path.Combine(Path.GetTempPath(), "norvabex-browser-" & Process.GetCurrentProcess().Id & ".log")
+    Public ReadOnly OptionsFolder As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ReadOnly optionsServer As Process
+
+    Sub New()
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(root, "stubs"))
+            root = Path.GetDirectoryName(root.TrimEnd("/"c))
+        Loop
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(root, "stubs", "browser") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("NORVABEX_BROWSER_LOG", BrowserLog)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "norvabex-config-" & Process.GetCurrentProcess().Id)).FullName)
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        optionsServer = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" {1} ""{2}""", Path.Combine(OptionsFolder, "OptionsServer.exe"), port, OptionsFolder)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        optionsServer.StandardOutput.ReadLine()
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & port)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() optionsServer.Kill()
+    End Sub
+
+    ''' <summary>Registers the add-in and loads it into the application, as the host does.</summary>
+    Public Function Start(ByVal hostName As String, ByVal app As Object) As AddinModule
+        AddinModule.AddinRegister(GetType(AddinModule))
+        Return CType(Program.LoadAddins(hostName, app).Single(), AddinModule)
+    End Function
+
+    ''' <summary>Clicks the control by its field name, then runs the message loop while windows are open.</summary>
+    Public Sub Click(ByVal addin As AddinModule, ByVal control As String)
+        Program.FindControl({addin}, control).PerformClick()
+        Program.WaitForWindows()
+    End Sub
+
+    ''' <summary>Once a window of type T shows, hands it to the action (which closes it, or else it is closed).</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If form Is Nothing Then Return
+                                   timer.Stop()
+                                   action(form)
+                                   If form.Visible AndAlso Not TypeOf form Is FillDialog AndAlso Not TypeOf form Is HideRowsDialog Then form.Close()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Closes the next message box and returns nothing; its text goes to the list given.</summary>
+    Public Sub CloseMessageBox(ByVal texts As List(Of String))
+        WhenShown(Of Form)(Sub(f)
+                               texts.Add(String.Join(" ", AllControls(f).Select(Function(c) c.Text)) & " " & f.Text)
+                           End Sub)
+    End Sub
+
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    Public Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
+        Return CType(form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    ''' <summary>The addresses the browser stand-in was asked to open since the last call.</summary>
+    Public Function Opened() As String()
+        If Not File.Exists(BrowserLog) Then Return {}
+        Dim lines() As String = File.ReadAllLines(BrowserLog)
+        File.Delete(BrowserLog)
+        Return lines
+    End Function
+
+    ''' <summary>Checks the named sites in the Options dialog and clicks OK.</summary>
+    Public Sub ChooseSites(ByVal addin As AddinModule, ByVal searchSites() As String, ByVal mapSites() As String)
+        WhenShown(Of theOptions)(Sub(f)
+                                     For Each pair In {Tuple.Create("mySearchListBox", searchSites), Tuple.Create("myMapListBox", mapSites)}
+                                         Dim list As CheckedListBox = Find(Of CheckedListBox)(f, pair.Item1)
+                                         For i As Integer = 0 To list.Items.Count - 1
+                                             list.SetItemChecked(i, pair.Item2.Contains(CStr(list.Items(i))))
+                                         Next
+                                     Next
+                                     Find(Of Button)(f, "OKButton").PerformClick()
+                                 End Sub)
+        Click(addin, "wmmOptions")
+    End Sub
+
+    ''' <summary>A workbook of three sheets, saved to a temporary file, opened in the Excel stand-in.</summary>
+    Public Function NewWorkbook(ByVal selection As String, ByVal fill As Action(Of XLWorkbook)) As Excel._Application
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
+        Using wb As New XLWorkbook()
+            wb.AddWorksheet("Sheet1")
+            wb.AddWorksheet("Data")
+            wb.AddWorksheet("Archive")
+            fill(wb)
+            wb.SaveAs(file)
+        End Using
+        Return New Excel._Application(file, selection)
+    End Function
+
+    Public Function Sheet(ByVal app As Excel._Application, ByVal name As String) As IXLWorksheet
+        Return app.ActiveWorkbook.Document.Worksheet(name)
+    End Function
+
+End Module
+
+''' <summary>Each test class starts from the harness, so that every add-in it makes sees the stand-ins.</summary>
+Public MustInherit Class HostedTest
+    Protected Sub New()
+        Opened()
+    End Sub
+
+    Protected Shared Function WordWith(ByVal text As String) As Word._Application
+        Return New Word._Application(New Word.Selection(Word.WdSelectionType.wdSelectionNormal, text))
+    End Function
+End Class
