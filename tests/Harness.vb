@@ -57,16 +57,13 @@ Public Module Harness
         timer.Start()
     End Sub
 
-    ''' <summary>Closes the next message box and returns nothing; its text goes to the list given.</summary>
+    ''' <summary>Closes the next message box; its caption and text (Mono's form keeps it in a field) go to the list.</summary>
     Public Sub CloseMessageBox(ByVal texts As List(Of String))
         WhenShown(Of Form)(Sub(f)
-                               texts.Add(String.Join(" ", AllControls(f).Select(Function(c) c.Text)) & " " & f.Text)
+                               Dim fields = f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                               texts.Add(f.Text & ": " & String.Join(" ", fields.Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
                            End Sub)
     End Sub
-
-    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
-    End Function
 
     Public Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
         Return CType(form.Controls.Find(name, True).Single(), T)
