@@ -40,15 +40,28 @@ Public Module Harness
 
     ''' <summary>Clicks the control by its field name, then runs the message loop while windows are open.</summary>
     Public Sub Click(ByVal addin As AddinModule, ByVal control As String)
+        ' A window no test closes is closed after a minute, and the test fails.
+        Dim timedOut As Boolean
+        Dim watchdog As New Timer With {.Interval = 60000}
+        AddHandler watchdog.Tick, Sub()
+                                      watchdog.Stop()
+                                      timedOut = True
+                                      For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                          f.Close()
+                                      Next
+                                  End Sub
+        watchdog.Start()
         Program.FindControl({addin}, control).PerformClick()
         Program.WaitForWindows()
+        watchdog.Stop()
+        If timedOut Then Throw New TimeoutException(control & " left a window open")
     End Sub
 
     ''' <summary>Once a window of type T shows, hands it to the action (which closes it, or else it is closed).</summary>
-    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+    Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T), Optional ByVal typeName As String = "")
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().FullName.Contains(typeName))
                                    If form Is Nothing Then Return
                                    timer.Stop()
                                    action(form)
@@ -62,7 +75,7 @@ Public Module Harness
         WhenShown(Of Form)(Sub(f)
                                Dim fields = f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                                texts.Add(f.Text & ": " & String.Join(" ", fields.Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
-                           End Sub)
+                           End Sub, "MessageBox")
     End Sub
 
     Public Function Find(Of T As Control)(ByVal form As Control, ByVal name As String) As T
@@ -115,6 +128,9 @@ Public MustInherit Class HostedTest
     Protected Sub New()
         Opened()
     End Sub
+
+    Protected Const MapAddress As String = "http://www.mapredirect.example/cgi-bin/bidsmap.pl?ver=1.0&engine=Google+Maps&addr="
+    Protected Const SearchAddress As String = "http://www.search-portal.example/cgi-bin/searchit.pl?ver=1.0&engine=Google&searchit="
 
     Protected Shared Function WordWith(ByVal text As String) As Word._Application
         Return New Word._Application(New Word.Selection(Word.WdSelectionType.wdSelectionNormal, text))
