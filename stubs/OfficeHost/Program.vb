@@ -20,28 +20,34 @@ Public Module Program
                                     "       OfficeHost outlook <control> <items file> [text selected in the first item]")
             Return 2
         End If
-        Select Case args(0).ToLowerInvariant()
-            Case "register" : Return Register(args(1), GetType(ComRegisterFunctionAttribute), "Registered")
-            Case "unregister" : Return Register(args(1), GetType(ComUnregisterFunctionAttribute), "Unregistered")
-        End Select
-        Dim hostName As String = ADXAddinModule.HostNames.FirstOrDefault(Function(n) n.ToLowerInvariant() = args(0).ToLowerInvariant())
-        If hostName Is Nothing Then
+        Dim command As String = args(0).ToLowerInvariant()
+        Dim registering As Boolean = command = "register" OrElse command = "unregister"
+        Dim hostName As String = ADXAddinModule.HostNames.FirstOrDefault(Function(n) n.ToLowerInvariant() = command)
+        If hostName Is Nothing AndAlso Not registering Then
             Console.Error.WriteLine("Unknown application: " & args(0))
             Return 2
         End If
-        Dim paths As List(Of String) = RegisteredAddins(hostName).Values.ToList()
+        Dim paths As List(Of String) = If(registering, New List(Of String) From {args(1)}, RegisteredAddins(hostName).Values.ToList())
         If paths.Count = 0 Then
             Console.Error.WriteLine("No add-in is registered for " & hostName & ".")
             Return 1
         End If
-        ' CreateObject finds a ProgId in the program's folder, as COM finds the add-in by its own
-        ' registration: the host runs in a domain based in the add-in's folder.
-        Dim addinFolder As String = Path.GetFullPath(Path.GetDirectoryName(paths(0))).TrimEnd("/"c)
+        ' As COM loads an add-in from its own folder (and CreateObject finds a ProgId in the
+        ' program's folder), the host runs in a domain based in the add-in's folder.
+        Dim addinFolder As String = Path.GetDirectoryName(Path.GetFullPath(paths(0)))
         If addinFolder <> Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory).TrimEnd("/"c) Then
             Dim setup As New AppDomainSetup With {.ApplicationBase = addinFolder}
-            Return AppDomain.CreateDomain(hostName, Nothing, setup).ExecuteAssembly(GetType(Program).Assembly.Location, args)
+            Return AppDomain.CreateDomain(command, Nothing, setup).ExecuteAssembly(GetType(Program).Assembly.Location, args)
         End If
-        Dim app As Object = StartApplication(args(0).ToLowerInvariant(), args.Skip(2).ToArray())
+        If command = "register" Then Return Register(args(1), GetType(ComRegisterFunctionAttribute), "Registered")
+        If command = "unregister" Then Return Register(args(1), GetType(ComUnregisterFunctionAttribute), "Unregistered")
+        Dim app As Object
+        Try
+            app = StartApplication(args(0).ToLowerInvariant(), args.Skip(2).ToArray())
+        Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is InvalidOperationException
+            Console.Error.WriteLine("Cannot open the document: " & ex.Message)
+            Return 2
+        End Try
         Dim addins As List(Of ADXAddinModule) = LoadAddins(hostName, app)
         Dim control As Object = FindControl(addins, args(1))
         If control Is Nothing Then
