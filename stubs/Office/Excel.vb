@@ -133,11 +133,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         ''' <summary>Freezes or unfreezes the panes of the active sheet, at the top-left cell of its view.</summary>
-        Public Property FreezePanes As Boolean
-            Get
-                Dim view As IXLSheetView = book.ActiveSheet.Sheet.SheetView
-                Return view.SplitRow > 0 OrElse view.SplitColumn > 0
-            End Get
+        Public WriteOnly Property FreezePanes As Boolean
             Set(ByVal value As Boolean)
                 Dim view As IXLSheetView = book.ActiveSheet.Sheet.SheetView
                 If value Then
@@ -267,12 +263,8 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        ''' <summary>Whether the range's rows (columns, for a range of columns) are hidden.</summary>
-        Public Property Hidden As Boolean
-            Get
-                If kind = RangeKind.Columns Then Return sheet.Column(left).IsHidden
-                Return sheet.Row(top).IsHidden
-            End Get
+        ''' <summary>Hides or shows the range's rows (columns, for a range of columns).</summary>
+        Public WriteOnly Property Hidden As Boolean
             Set(ByVal value As Boolean)
                 If kind = RangeKind.Columns Then
                     For Each col As IXLColumn In If(right - left > 1000, sheet.Columns().Where(Function(x) x.ColumnNumber() >= left AndAlso x.ColumnNumber() <= right), Enumerable.Range(left, right - left + 1).Select(Function(n) sheet.Column(n)))
