@@ -65,7 +65,7 @@ Public Module Harness
                                    If form Is Nothing Then Return
                                    timer.Stop()
                                    action(form)
-                                   If form.Visible AndAlso Not TypeOf form Is FillDialog AndAlso Not TypeOf form Is HideRowsDialog Then form.Close()
+                                   If form.Visible Then form.Close()
                                End Sub
         timer.Start()
     End Sub

@@ -43,7 +43,7 @@ Public Module Program
         If command = "unregister" Then Return Register(args(1), GetType(ComUnregisterFunctionAttribute), "Unregistered")
         Dim app As Object
         Try
-            app = StartApplication(args(0).ToLowerInvariant(), args.Skip(2).ToArray())
+            app = StartApplication(command, args.Skip(2).ToArray())
         Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is InvalidOperationException
             Console.Error.WriteLine("Cannot open the document: " & ex.Message)
             Return 2
@@ -143,7 +143,8 @@ Public Module Program
     Public Function FindControl(ByVal addins As IEnumerable(Of ADXAddinModule), ByVal name As String) As Object
         For Each addin As ADXAddinModule In addins
             Dim prop As PropertyInfo = addin.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If prop IsNot Nothing AndAlso (TypeOf prop.GetValue(addin) Is ADXRibbonButton OrElse TypeOf prop.GetValue(addin) Is ADXCommandBarButton) Then Return prop.GetValue(addin)
+            Dim control As Object = If(prop Is Nothing, Nothing, prop.GetValue(addin))
+            If TypeOf control Is ADXRibbonButton OrElse TypeOf control Is ADXCommandBarButton Then Return control
         Next
         Return Nothing
     End Function
