@@ -39,6 +39,9 @@ Public NotInheritable Class theOptions
     Private Sub loadOptionsProcess()
         loadList("www.optionsserver.example/search.txt", mySearchListBox)
         loadList("www.optionsserver.example/map.txt", myMapListBox)
+        ' The server's lists may arrive after Load has checked the saved sites: check them again.
+        setCollectionListBox(mySearchList, mySearchListBox)
+        setCollectionListBox(myMapList, myMapListBox)
 
     End Sub
 

@@ -90,9 +90,31 @@ Public Module Harness
         Return lines
     End Function
 
-    ''' <summary>Checks the named sites in the Options dialog and clicks OK.</summary>
+    ''' <summary>Runs the message loop until the condition holds, for ten seconds at most.</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim deadline As Date = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>The items (or the checked items) of a list in the Options dialog.</summary>
+    Public Function ListItems(ByVal f As theOptions, ByVal name As String, Optional ByVal checkedOnly As Boolean = False) As String()
+        Dim list As CheckedListBox = Find(Of CheckedListBox)(f, name)
+        Return If(checkedOnly, list.CheckedItems.Cast(Of Object)(), list.Items.Cast(Of Object)()).Select(Function(o) CStr(o)).ToArray()
+    End Function
+
+    ''' <summary>Whether the dialog holds the server's lists, which arrive on a thread of their own.</summary>
+    Public Function HasServedLists(ByVal f As theOptions) As Boolean
+        Return ListItems(f, "mySearchListBox").SequenceEqual(File.ReadAllLines(Path.Combine(OptionsFolder, "search.txt"))) AndAlso
+            ListItems(f, "myMapListBox").SequenceEqual(File.ReadAllLines(Path.Combine(OptionsFolder, "map.txt")))
+    End Function
+
+    ''' <summary>Checks the named sites in the Options dialog, once the server's lists are in, and clicks OK.</summary>
     Public Sub ChooseSites(ByVal addin As AddinModule, ByVal searchSites() As String, ByVal mapSites() As String)
         WhenShown(Of theOptions)(Sub(f)
+                                     WaitFor(Function() HasServedLists(f))
                                      For Each pair In {Tuple.Create("mySearchListBox", searchSites), Tuple.Create("myMapListBox", mapSites)}
                                          Dim list As CheckedListBox = Find(Of CheckedListBox)(f, pair.Item1)
                                          For i As Integer = 0 To list.Items.Count - 1

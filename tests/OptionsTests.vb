@@ -4,34 +4,23 @@ Imports NorvaBex
 Public Class OptionsTests
     Inherits HostedTest
 
-    Private Shared Function Items(ByVal list As CheckedListBox, ByVal checkedOnly As Boolean) As String()
-        Return If(checkedOnly, list.CheckedItems.Cast(Of Object)(), list.Items.Cast(Of Object)()).Select(Function(o) CStr(o)).ToArray()
-    End Function
-
     <Fact>
     Public Sub OptionsShowsTheServersListsOkSavesTheChecksAndCancelKeepsThem()
         Dim lists As New List(Of String())
-        Dim served() As String = File.ReadAllLines(Path.Combine(OptionsFolder, "search.txt"))
-        Dim servedMaps() As String = File.ReadAllLines(Path.Combine(OptionsFolder, "map.txt"))
         WhenShown(Of theOptions)(Sub(f)
-                                     ' The lists arrive from the server on a thread of their own.
-                                     Dim deadline As Date = Now.AddSeconds(10)
-                                     Do Until Items(Find(Of CheckedListBox)(f, "mySearchListBox"), False).SequenceEqual(served) AndAlso Items(Find(Of CheckedListBox)(f, "myMapListBox"), False).SequenceEqual(servedMaps) OrElse Now > deadline
-                                         Application.DoEvents()
-                                         Threading.Thread.Sleep(50)
-                                     Loop
-                                     lists.Add(Items(Find(Of CheckedListBox)(f, "mySearchListBox"), False))
-                                     lists.Add(Items(Find(Of CheckedListBox)(f, "myMapListBox"), False))
+                                     WaitFor(Function() HasServedLists(f))
+                                     lists.Add(ListItems(f, "mySearchListBox"))
+                                     lists.Add(ListItems(f, "myMapListBox"))
                                  End Sub)
         Click(Start("Word", WordWith("text")), "wOptionsBut")
-        Assert.Equal(served, lists(0))
-        Assert.Equal(servedMaps, lists(1))
+        Assert.Equal(File.ReadAllLines(Path.Combine(OptionsFolder, "search.txt")), lists(0))
+        Assert.Equal(File.ReadAllLines(Path.Combine(OptionsFolder, "map.txt")), lists(1))
 
         ChooseSites(Start("Word", WordWith("text")), {"Bing", "Wikipedia"}, {"OpenStreetMap"})
         For Each control As String In {"eOptionsBut", "olcbOptions"}
             WhenShown(Of theOptions)(Sub(f)
-                                         lists.Add(Items(Find(Of CheckedListBox)(f, "mySearchListBox"), True))
-                                         lists.Add(Items(Find(Of CheckedListBox)(f, "myMapListBox"), True))
+                                         lists.Add(ListItems(f, "mySearchListBox", True))
+                                         lists.Add(ListItems(f, "myMapListBox", True))
                                          Find(Of CheckedListBox)(f, "mySearchListBox").SetItemChecked(0, True)
                                          Find(Of Button)(f, "ACancelButton").PerformClick()
                                      End Sub)
@@ -39,6 +28,59 @@ Public Class OptionsTests
             Assert.Equal({"Bing", "Wikipedia"}, lists(lists.Count - 2))
             Assert.Equal({"OpenStreetMap"}, lists(lists.Count - 1))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub SavedSitesStayCheckedWhenTheServersListsArriveAfterTheDialogHasLoadedAndOkKeepsThem()
+        ChooseSites(Start("Word", WordWith("text")), {"Bing", "Wikipedia"}, {"OpenStreetMap"})
+        ' A proxy of the test's own answers only once the dialog shows.
+        Dim shown As New Threading.ManualResetEvent(False)
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim answer As New Threading.Thread(Sub()
+                                                Try
+                                                    Do
+                                                        Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient(), stream As Net.Sockets.NetworkStream = client.GetStream()
+                                                            Dim reader As New StreamReader(stream)
+                                                            Dim address As String = reader.ReadLine().Split(" "c)(1)
+                                                            Do While reader.ReadLine() <> ""
+                                                            Loop
+                                                            shown.WaitOne()
+                                                            Dim body() As Byte = File.ReadAllBytes(Path.Combine(OptionsFolder, address.Substring(address.LastIndexOf("/"c) + 1)))
+                                                            Dim header() As Byte = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                                                            stream.Write(header, 0, header.Length)
+                                                            stream.Write(body, 0, body.Length)
+                                                        End Using
+                                                    Loop
+                                                Catch ex As Exception
+                                                    ' The listener has stopped.
+                                                End Try
+                                            End Sub) With {.IsBackground = True}
+        answer.Start()
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        Dim lists As New List(Of String())
+        Try
+            WhenShown(Of theOptions)(Sub(f)
+                                         shown.Set()
+                                         WaitFor(Function() HasServedLists(f) AndAlso ListItems(f, "mySearchListBox", True).Length = 2 AndAlso ListItems(f, "myMapListBox", True).Length = 1)
+                                         lists.Add(ListItems(f, "mySearchListBox"))
+                                         lists.Add(ListItems(f, "mySearchListBox", True))
+                                         lists.Add(ListItems(f, "myMapListBox", True))
+                                         Find(Of Button)(f, "OKButton").PerformClick()
+                                         lists.Add(f.mySearchList.Cast(Of String)().ToArray())
+                                         lists.Add(f.myMapList.Cast(Of String)().ToArray())
+                                     End Sub)
+            Click(Start("Word", WordWith("text")), "wOptionsBut")
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            listener.Stop()
+        End Try
+        Assert.Equal(File.ReadAllLines(Path.Combine(OptionsFolder, "search.txt")), lists(0))
+        Assert.Equal({"Bing", "Wikipedia"}, lists(1))
+        Assert.Equal({"OpenStreetMap"}, lists(2))
+        Assert.Equal({"Bing", "Wikipedia"}, lists(3))
+        Assert.Equal({"OpenStreetMap"}, lists(4))
     End Sub
 
     <Fact>
