@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports ClosedXML.Excel
+Imports DocumentFormat.OpenXml
 Imports NorvaBex
 
 Public Class ExcelTests
@@ -52,7 +53,6 @@ Public Class ExcelTests
     <InlineData(False, "Top to Bottom", "UsePrev", "", "A1:A5", "x,,,y,", "x,x,x,y,y")>
     <InlineData(False, "Bottom to Top", "UsePrev", "", "A1:A5", ",x,,y,", "x,x,y,y,")>
     <InlineData(False, "Top to Bottom", "UseVal", "7", "A1:A5", "x,,3,,", "x,7,3,7,7")>
-    <InlineData(False, "Top to Bottom", "UsePrevC", "", "A1:A4", "1,=A1*2,,", "1,2,4,8")>
     <InlineData(True, "Left to Right", "UsePrev", "", "A1:E1", "x,,y,,", "x,x,y,y,y")>
     <InlineData(True, "Right to Left", "UsePrev", "", "A1:E1", ",x,,y,", "x,x,y,y,")>
     <InlineData(True, "Left to Right", "UseVal", "z", "A1:E1", ",x,,y,", "z,x,z,y,z")>
@@ -63,6 +63,23 @@ Public Class ExcelTests
         Click(Start("Excel", app), "eFillinBut")
         Assert.Equal({range}, fields)
         Assert.Equal(after, Column(app, range))
+    End Sub
+
+    <Fact>
+    Public Sub FillTheBlanksCopyingFormulasKeepsAFormulaTheFileHoldsNoValueForAndFillsFromIt()
+        ' Some tools other than Excel write a formula with an empty value.
+        Dim app As Excel._Application = NewWorkbook("Sheet1!A1:A4", Sub(wb) Fill(wb, "A1:A4", "1,=A1*2,,"),
+                                                    Sub(file)
+                                                        Using doc As Packaging.SpreadsheetDocument = Packaging.SpreadsheetDocument.Open(file, True)
+                                                            For Each cell As Spreadsheet.Cell In doc.WorkbookPart.WorksheetParts.SelectMany(Function(p) p.Worksheet.Descendants(Of Spreadsheet.Cell)()).Where(Function(c) c.CellFormula IsNot Nothing)
+                                                                cell.CellValue = New Spreadsheet.CellValue("")
+                                                            Next
+                                                        End Using
+                                                    End Sub)
+        FillDialogWith(False, "Top to Bottom", "UsePrevC", "", True)
+        Click(Start("Excel", app), "eFillinBut")
+        Assert.Equal("1,2,4,8", Column(app, "A1:A4"))
+        Assert.Equal({"", "A1*2", "A2*2", "A3*2"}, Sheet(app, "Sheet1").Range("A1:A4").Cells().Select(Function(c) c.FormulaA1))
     End Sub
 
     <Fact>

@@ -126,8 +126,8 @@ Public Module Harness
         Click(addin, "wmmOptions")
     End Sub
 
-    ''' <summary>A workbook of three sheets, saved to a temporary file, opened in the Excel stand-in.</summary>
-    Public Function NewWorkbook(ByVal selection As String, ByVal fill As Action(Of XLWorkbook)) As Excel._Application
+    ''' <summary>A workbook of three sheets, saved to a temporary file (then changed, if asked), opened in the Excel stand-in.</summary>
+    Public Function NewWorkbook(ByVal selection As String, ByVal fill As Action(Of XLWorkbook), Optional ByVal change As Action(Of String) = Nothing) As Excel._Application
         Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
         Using wb As New XLWorkbook()
             wb.AddWorksheet("Sheet1")
@@ -136,6 +136,7 @@ Public Module Harness
             fill(wb)
             wb.SaveAs(file)
         End Using
+        If change IsNot Nothing Then change(file)
         Return New Excel._Application(file, selection)
     End Function
 

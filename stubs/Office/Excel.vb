@@ -13,7 +13,10 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class _Application
         ''' <summary>Opens the workbook and selects a range such as Sheet1!B2:D6 (host only).</summary>
         Public Sub New(ByVal workbookPath As String, ByVal selection As String)
-            ActiveWorkbook = New Workbook(New XLWorkbook(workbookPath))
+            ' Excel calculates a workbook as it opens it; a file from another tool may store no formula values.
+            Dim document As New XLWorkbook(workbookPath)
+            document.RecalculateAllFormulas()
+            ActiveWorkbook = New Workbook(document)
             Dim cut As Integer = selection.LastIndexOf("!"c)
             Dim sheet As Worksheet = ActiveWorkbook.Sheets.First(Function(s) cut < 0 OrElse s.Sheet.Name = selection.Substring(0, cut).Trim("'"c))
             sheet.Activate()
