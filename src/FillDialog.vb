@@ -132,7 +132,7 @@ Public Class FillDialog
                 If worker.CancellationPending Then
                     Return True
                 Else
-                    worker.ReportProgress(CInt(i * j / (range1.Columns.Count * range1.Rows.Count) * 100))
+                    worker.ReportProgress(CInt(((j - 1) * range1.Rows.Count + Math.Abs(i - firstColumn) + 1) / (range1.Columns.Count * range1.Rows.Count) * 100))
                 End If
 
             Next i
@@ -167,7 +167,8 @@ Public Class FillDialog
 
             ' Reset per row, so a value never carries over from one row into the next.
             prevVal = ""
-            If myValueTypePrev = False Then
+            Dim prevRange As Excel.Range = Nothing
+            If myValueTypePrev = False And myValueTypePrevC = False Then
                 prevVal = myValue 'use custom value as previous one
             End If
 
@@ -175,18 +176,20 @@ Public Class FillDialog
 
                 If range1.Cells(i, j).value.ToString() = "" Then
                     range1.Cells(i, j).value = prevVal
+                    If myValueTypePrevC = True Then prevRange.Copy(range1.Cells(i, j))
                 Else
                     prevVal = range1.Cells(i, j).value.ToString
+                    prevRange = range1.Cells(i, j)
                 End If
                 ' In fixed-value mode this is reset after every cell, so non-blank cells never
                 ' feed later blanks.
-                If myValueTypePrev = False Then
+                If myValueTypePrev = False And myValueTypePrevC = False Then
                     prevVal = myValue 'use custom value as previous one
                 End If
                 If worker.CancellationPending Then
                     Return True
                 Else
-                    worker.ReportProgress(CInt(i * j / (range1.Columns.Count * range1.Rows.Count) * 100))
+                    worker.ReportProgress(CInt(((i - 1) * range1.Columns.Count + Math.Abs(j - firstRow) + 1) / (range1.Columns.Count * range1.Rows.Count) * 100))
                 End If
 
             Next j

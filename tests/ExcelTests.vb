@@ -56,6 +56,7 @@ Public Class ExcelTests
     <InlineData(True, "Left to Right", "UsePrev", "", "A1:E1", "x,,y,,", "x,x,y,y,y")>
     <InlineData(True, "Right to Left", "UsePrev", "", "A1:E1", ",x,,y,", "x,x,y,y,")>
     <InlineData(True, "Left to Right", "UseVal", "z", "A1:E1", ",x,,y,", "z,x,z,y,z")>
+    <InlineData(True, "Left to Right", "UsePrevC", "0", "A1:D1", "1,=A1*2,,", "1,2,4,8")>
     Public Sub FillTheBlanksFillsInTheChosenWay(ByVal byColumn As Boolean, ByVal direction As String, ByVal mode As String, ByVal value As String, ByVal range As String, ByVal before As String, ByVal after As String)
         Dim app As Excel._Application = NewWorkbook("Sheet1!" & range, Sub(wb) Fill(wb, range, before))
         Dim fields As New List(Of String)
