@@ -39,6 +39,8 @@ Public Class BusyBox
     End Sub
 
     Private Sub backgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles backgroundWorker1.RunWorkerCompleted
+        ' An error the process threw ends up here; it is shown, not taken for a finished run.
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.OkOnly)
         Me.Close()
     End Sub
     Public Sub New()

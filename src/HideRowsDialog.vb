@@ -208,7 +208,9 @@ Public Class HideRowsDialog
                     cols = buildEq(aRow, myCellIdx)
                     If cols <> "" Then
 
-                        bCurrCol = .ActiveSheet.Evaluate(cols)
+                        ' An error value, from the formula or a cell it reads, is not True.
+                        Dim result As Object = .ActiveSheet.Evaluate(cols)
+                        bCurrCol = TypeOf result Is Boolean AndAlso result
                         ' Conditions fold left to right with no precedence, so A OR B AND C means
                         ' (A OR B) AND C.
                         Select Case sAnd

@@ -100,8 +100,9 @@ Public Class ExcelTests
     End Sub
 
     Private Shared Function RowFilterData(ByVal selection As String) As Excel._Application
+        ' A5 holds an error value, which meets no condition.
         Return NewWorkbook(selection, Sub(wb)
-                                          Fill(wb, "A1:A6", "Qty,3,8,9,2,7")
+                                          Fill(wb, "A1:A6", "Qty,3,8,9,=NA(),7")
                                           Fill(wb, "B1:B6", "City,Paris,Nantes,Lyon,Milan,Rome")
                                           wb.Worksheet("Sheet1").Row(2).Hide()
                                       End Sub)
@@ -131,6 +132,20 @@ Public Class ExcelTests
         Click(Start("Excel", app), "eRowFilterPlusBut")
         Assert.Equal({"2-6 AB"}, fields)
         Assert.Equal({3}, HiddenRows(app))
+    End Sub
+
+    <Fact>
+    Public Sub RowFilterPlusShowsTheErrorThatStopsIt()
+        Dim app As Excel._Application = RowFilterData("Sheet1!A2:B6")
+        WhenShown(Of HideRowsDialog)(Sub(f)
+                                         Find(Of TextBox)(f, "StartRow").Text = "x"
+                                         Find(Of Button)(f, "OK_Button").PerformClick()
+                                     End Sub)
+        Dim messages As New List(Of String)
+        CloseMessageBox(messages)
+        Click(Start("Excel", app), "eRowFilterPlusBut")
+        Assert.Contains("""x""", messages.Single())
+        Assert.Equal({2}, HiddenRows(app))
     End Sub
 
     <Fact>
