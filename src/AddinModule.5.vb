@@ -593,8 +593,9 @@ Partial Public Class AddinModule
     End Function
 
     ''' <summary>
-    ''' Unfreezes panes on every sheet of the active workbook and reports how many sheets were
-    ''' visited. No error handler is set, so a failure stops the loop.
+    ''' Unfreezes panes on every visible worksheet of the active workbook and reports how many
+    ''' sheets were visited. Chart sheets have no panes, and a hidden sheet cannot be activated,
+    ''' so both are passed over. No error handler is set, so a failure stops the loop.
     ''' </summary>
     Public Sub BidSUnfreeze()
         Dim ws As Excel.Worksheet
@@ -602,10 +603,11 @@ Partial Public Class AddinModule
         Dim sheetCount As Integer = 0
         Dim response As Integer
         With ExcelApp
-            For Each ws In .ActiveWorkbook.Sheets
+            For Each ws In .ActiveWorkbook.Worksheets
                 ' FreezePanes belongs to a window and acts on the sheet that window shows.
                 ' Each sheet must therefore be activated before the loop can clear its panes.
-                ' The last sheet in the workbook is left active afterwards.
+                ' The last visible sheet in the workbook is left active afterwards.
+                If ws.Visible <> Excel.XlSheetVisibility.xlSheetVisible Then Continue For
                 CType(ws, Excel._Worksheet).Activate()
                 For Each win In .ActiveWorkbook.Windows
                     win.FreezePanes = False

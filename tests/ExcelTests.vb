@@ -218,16 +218,19 @@ Public Class ExcelTests
     End Sub
 
     <Fact>
-    Public Sub UnfreezeAllUnfreezesEverySheetAndCountsThem()
+    Public Sub UnfreezeAllUnfreezesEveryVisibleSheetAndCountsThem()
+        ' A hidden sheet cannot be activated, so it is passed over and keeps its panes.
         Dim app As Excel._Application = NewWorkbook("Sheet1!A1", Sub(wb)
                                                                  wb.Worksheet("Sheet1").SheetView.Freeze(1, 1)
+                                                                 wb.Worksheet("Data").SheetView.Freeze(1, 0)
+                                                                 wb.Worksheet("Data").Visibility = XLWorksheetVisibility.Hidden
                                                                  wb.Worksheet("Archive").SheetView.Freeze(2, 0)
                                                              End Sub)
         Dim messages As New List(Of String)
         CloseMessageBox(messages)
         Click(Start("Excel", app), "eUnFreezeAllBut")
-        Assert.Contains("Unfreeze ( 3) Worksheets Complete.", messages.Single())
-        Assert.All(app.ActiveWorkbook.Sheets, Sub(ws) Assert.Equal(0, ws.Sheet.SheetView.SplitRow + ws.Sheet.SheetView.SplitColumn))
+        Assert.Contains("Unfreeze ( 2) Worksheets Complete.", messages.Single())
+        Assert.Equal({0, 1, 0}, app.ActiveWorkbook.Sheets.Select(Function(ws) ws.Sheet.SheetView.SplitRow + ws.Sheet.SheetView.SplitColumn))
         Assert.Equal("Archive", app.ActiveWorkbook.ActiveSheet.Sheet.Name)
     End Sub
 

@@ -51,6 +51,12 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Document As XLWorkbook
         Public ReadOnly Property Sheets As New List(Of Worksheet)
+        ''' <summary>The worksheets; ClosedXML reads no chart sheets, so these are all the sheets.</summary>
+        Public ReadOnly Property Worksheets As List(Of Worksheet)
+            Get
+                Return Sheets
+            End Get
+        End Property
         Public ReadOnly Property Windows As New List(Of Window)
         Public Property ActiveSheet As Worksheet
     End Class
@@ -65,7 +71,9 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Sheet As IXLWorksheet
 
+        ''' <summary>Makes this the active sheet; as in Excel, a hidden sheet cannot be.</summary>
         Public Sub Activate()
+            If Visible <> XlSheetVisibility.xlSheetVisible Then Throw New InvalidOperationException("A hidden sheet cannot be activated.")
             book.ActiveSheet = CType(Me, Worksheet)
             Sheet.SetTabActive()
         End Sub
