@@ -40,9 +40,19 @@ Public NotInheritable Class theOptions
         loadList("www.optionsserver.example/search.txt", mySearchListBox)
         loadList("www.optionsserver.example/map.txt", myMapListBox)
         ' The server's lists may arrive after Load has checked the saved sites: check them again.
-        setCollectionListBox(mySearchList, mySearchListBox)
-        setCollectionListBox(myMapList, myMapListBox)
+        onFormThread(Sub()
+                         setCollectionListBox(mySearchList, mySearchListBox)
+                         setCollectionListBox(myMapList, myMapListBox)
+                     End Sub)
 
+    End Sub
+
+    ''' <summary>
+    ''' Runs the work on the form's own thread once the form has a window (the lists are then
+    ''' the window's); before that, on this thread.
+    ''' </summary>
+    Private Sub onFormThread(ByVal work As MethodInvoker)
+        If InvokeRequired Then BeginInvoke(work) Else work()
     End Sub
 
     Private Sub loadList(ByVal filename As String, ByVal aCheckedListBox As CheckedListBox)
@@ -65,13 +75,17 @@ Public NotInheritable Class theOptions
 
             ' Read the content.
             tempLine = reader.ReadLine
-            ' Cleared only after GetResponse succeeded, so a failed request keeps the designer's
-            ' built-in items.
-            aCheckedListBox.Items.Clear()
+            Dim lines As New List(Of String)
             While Not tempLine Is Nothing
-                aCheckedListBox.Items.Add(tempLine, False)
+                lines.Add(tempLine)
                 tempLine = reader.ReadLine
             End While
+            ' Cleared only after the whole list was read, so a failed request keeps the
+            ' designer's built-in items.
+            onFormThread(Sub()
+                             aCheckedListBox.Items.Clear()
+                             aCheckedListBox.Items.AddRange(lines.ToArray())
+                         End Sub)
 
 
             ' Cleanup the streams and the response.
@@ -92,9 +106,8 @@ Public NotInheritable Class theOptions
 
     Private Sub setListBox(ByVal aString As String, ByVal aCheckedListBox As CheckedListBox)
         Try
-            ' FindString is a case-insensitive prefix match returning the first hit, so a saved
-            ' "Google" checks the first item that starts with "Google".
-            Dim index As Integer = aCheckedListBox.FindString(aString)
+            ' Only the item of exactly the saved name is checked.
+            Dim index As Integer = aCheckedListBox.Items.IndexOf(aString)
             If (index >= 0) Then
                 aCheckedListBox.SetItemCheckState(index, CheckState.Checked)
                 ' A CheckedListBox allows only one selected item, so only the last match stays
@@ -169,6 +182,7 @@ Public NotInheritable Class theOptions
             ' Close file
             sw.Close()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly)
             Exit Sub
         End Try
     End Sub

@@ -60,6 +60,8 @@ Public Class OptionsTests
         Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
         Dim lists As New List(Of String())
+        ' As under a debugger: a list touched off the form's thread throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         Try
             WhenShown(Of theOptions)(Sub(f)
                                          shown.Set()
@@ -73,6 +75,7 @@ Public Class OptionsTests
                                      End Sub)
             Click(Start("Word", WordWith("text")), "wOptionsBut")
         Finally
+            Control.CheckForIllegalCrossThreadCalls = False
             Net.WebRequest.DefaultWebProxy = proxy
             listener.Stop()
         End Try
