@@ -528,6 +528,7 @@ Partial Public Class AddinModule
                 If getAddressText = "" Then
                     getAddressText = oContact.OtherAddressPostOfficeBox & " " & oContact.OtherAddress
                 End If
+                getAddressText = Trim(getAddressText)
             ElseIf msgClass = "IPM.Note" Then
                 safeInsp = CreateObject("Redemption.SafeInspector")
                 oInspector = OutlookApp.ActiveInspector
@@ -683,10 +684,11 @@ Partial Public Class AddinModule
                 browserProcess.WaitForInputIdle(20000)
                 System.Threading.Thread.Sleep(1500)
             End If
+            browserProcess.Dispose()
         Else
             ' The URL is started directly, so it opens with whatever handler the system has
             ' for it. The thread then sleeps for one second.
-            System.Diagnostics.Process.Start(url)
+            System.Diagnostics.Process.Start(url).Dispose()
             System.Threading.Thread.Sleep(1000)
         End If
     End Sub

@@ -129,9 +129,10 @@ Partial Public Class AddinModule
                 myProcess.WaitForInputIdle(20000)
                 Threading.Thread.Sleep(1500)
             End If
+            myProcess.Dispose()
         Else
 
-            System.Diagnostics.Process.Start(baseString)
+            System.Diagnostics.Process.Start(baseString).Dispose()
             Threading.Thread.Sleep(1000)
         End If
 
@@ -143,6 +144,8 @@ Partial Public Class AddinModule
         If System.Environment.OSVersion.Version.Major > 5 Then
             ' Vista or higher
             thisKey = CStr(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\Shell\Associations\UrlAssociations\http\UserChoice\", "Progid", "IE.HTTP"))
+            ' GetValue gives the default only for a missing value; for a missing key it gives Nothing.
+            If thisKey Is Nothing Then thisKey = "IE.HTTP"
 
             getBrowserName = CStr(Microsoft.Win32.Registry.GetValue("HKEY_CLASSES_ROOT\" & Trim(thisKey) & "\shell\open\command", "", "IEXPLORE.EXE"))
         Else
@@ -150,6 +153,7 @@ Partial Public Class AddinModule
 
             getBrowserName = CStr(Microsoft.Win32.Registry.GetValue("HKEY_CLASSES_ROOT\http\shell\open\command", "", "IEXPLORE.EXE"))
         End If
+        If getBrowserName Is Nothing Then getBrowserName = "IEXPLORE.EXE"
         getBrowserName = stripExName(getBrowserName)
 
     End Function

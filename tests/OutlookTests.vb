@@ -42,7 +42,7 @@ Public Class OutlookTests
     Public Sub ContactAddressFallsThroughAndTheLastSelectedItemDecides()
         Assert.Equal("PO 5 1 High St", Start("Outlook", OutlookWith("IPM.Contact|BusinessAddressPostOfficeBox=PO 5|BusinessAddress=1 High St|HomeAddress=2 Elm Rd")).getAddressText())
         Assert.Equal("2 Elm Rd", Start("Outlook", OutlookWith("IPM.Contact|HomeAddress=2 Elm Rd|OtherAddress=3 Oak Ln")).getAddressText())
-        Assert.Equal(" 3 Oak Ln", Start("Outlook", OutlookWith("IPM.Contact|FullName=Ann Lee|OtherAddress=3 Oak Ln")).getAddressText())
+        Assert.Equal("3 Oak Ln", Start("Outlook", OutlookWith("IPM.Contact|FullName=Ann Lee|OtherAddress=3 Oak Ln")).getAddressText())
         Assert.Equal("2 Elm Rd", Start("Outlook", OutlookWith("IPM.Appointment|Location=York", "IPM.Contact|HomeAddress=2 Elm Rd")).getAddressText())
     End Sub
 
