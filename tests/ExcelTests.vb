@@ -31,10 +31,10 @@ Public Class ExcelTests
         For Each control As String In {"eMapItBut", "ecmMapIt", "eSearchItBut", "exmmSearchIt"}
             Click(addin, control)
         Next
-        Assert.Equal({"http://www.mapredirect.example/cgi-bin/bidsmap.pl?ver=1.0&engine=Google+Maps&addr=+Paris+France+12+",
-                      "http://www.mapredirect.example/cgi-bin/bidsmap.pl?ver=1.0&engine=Google+Maps&addr=+Paris+France+12+",
-                      "http://www.search-portal.example/cgi-bin/searchit.pl?ver=1.0&engine=Google&searchit=+Paris+France+12+",
-                      "http://www.search-portal.example/cgi-bin/searchit.pl?ver=1.0&engine=Google&searchit=+Paris+France+12+"}, Opened())
+        Assert.Equal({MapAddress & "+Paris+France+12+",
+                      MapAddress & "+Paris+France+12+",
+                      SearchAddress & "+Paris+France+12+",
+                      SearchAddress & "+Paris+France+12+"}, Opened())
     End Sub
 
     ''' <summary>Sets the Fill the Blanks dialog as a user would, and clicks OK or Cancel.</summary>

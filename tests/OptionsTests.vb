@@ -93,8 +93,8 @@ Public Class OptionsTests
         Opened()
         addin.MapGrp("10 Downing St")
         addin.SearchGrp("10 Downing St")
-        Assert.Equal({"http://www.mapredirect.example/cgi-bin/bidsmap.pl?ver=1.0&engine=Google+Maps&addr=10+Downing+St",
-                      "http://www.search-portal.example/cgi-bin/searchit.pl?ver=1.0&engine=Google&searchit=10+Downing+St"}, Opened())
+        Assert.Equal({MapAddress & "10+Downing+St",
+                      SearchAddress & "10+Downing+St"}, Opened())
         addin.MapGrp("")
         addin.SearchGrp(Nothing)
         Assert.Empty(Opened())
