@@ -37,6 +37,7 @@ Partial Public Class AddinModule
     Friend WithEvents wDocComplyBut As AddinExpress.MSO.ADXRibbonButton
     Friend WithEvents ribbonIcons As System.Windows.Forms.ImageList
     Friend WithEvents eLiteGrp As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents FenmeRaGrp As AddinExpress.MSO.ADXRibbonGroup
 #End Region
 
 #Region " AddinExpress Designer "
@@ -210,6 +211,10 @@ Partial Public Class AddinModule
     Friend WithEvents exmmOptions As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents olmmOptions As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents OlIxneMexInspCommandBar As AddinExpress.MSO.ADXOlInspectorCommandBar
+    Friend WithEvents olInspcbSearchIt As AddinExpress.MSO.ADXCommandBarButton
+    Friend WithEvents olInspcbInfo As AddinExpress.MSO.ADXCommandBarButton
+    Friend WithEvents olInspcbMapIt As AddinExpress.MSO.ADXCommandBarButton
+    Friend WithEvents olcbOptions As AddinExpress.MSO.ADXCommandBarButton
     ''' <summary>
     ''' This is the designer's container. Components registered in it can be disposed together with
     ''' the module.
