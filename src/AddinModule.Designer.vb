@@ -1,10 +1,17 @@
+Option Strict Off
+Option Explicit On
+Imports Microsoft.Office.Core
 Imports System
 Imports System.Windows.Forms
 Imports AddinExpress.MSO
 Imports System.Drawing
+Imports Microsoft.Office.Interop
+Imports AddinExpress.OL
 
 Partial Public Class AddinModule
     Inherits AddinExpress.MSO.ADXAddinModule
+
+#Region " Component Designer generated code "
 
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -1949,4 +1956,7 @@ Partial Public Class AddinModule
         Me.SupportedApps = AddinExpress.MSO.ADXOfficeHostApp.ohaExcel Or AddinExpress.MSO.ADXOfficeHostApp.ohaWord Or AddinExpress.MSO.ADXOfficeHostApp.ohaOutlook Or AddinExpress.MSO.ADXOfficeHostApp.ohaPowerPoint
 
     End Sub
+
+#End Region
+
 End Class
