@@ -60,7 +60,7 @@ Partial Public Class AddinModule
         Me.pbSearchIt = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
         Me.pbAboutIt = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
         Me.pptRibbon = New AddinExpress.MSO.ADXRibbonTab(Me.components)
-        Me.AdxRibbonGroup1 = New AddinExpress.MSO.ADXRibbonGroup(Me.components)
+        Me.pLiteGrp = New AddinExpress.MSO.ADXRibbonGroup(Me.components)
         Me.pptMapIt = New AddinExpress.MSO.ADXRibbonButton(Me.components)
         Me.pptSearchIt = New AddinExpress.MSO.ADXRibbonButton(Me.components)
         Me.pOptionsBut = New AddinExpress.MSO.ADXRibbonButton(Me.components)
@@ -158,7 +158,7 @@ Partial Public Class AddinModule
         Me.pptcpMapIt = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
         Me.pptcpSearchIt = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
         Me.pMainMenu = New AddinExpress.MSO.ADXMainMenu(Me.components)
-        Me.AdxCommandBarPopup1 = New AddinExpress.MSO.ADXCommandBarPopup(Me.components)
+        Me.pMenuBarPopup = New AddinExpress.MSO.ADXCommandBarPopup(Me.components)
         Me.pmmMapIt = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
         Me.pmmSearchIt = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
         Me.pmmOptions = New AddinExpress.MSO.ADXCommandBarButton(Me.components)
@@ -695,19 +695,19 @@ Partial Public Class AddinModule
         'pptRibbon
         '
         Me.pptRibbon.Caption = "IxneMex"
-        Me.pptRibbon.Controls.Add(Me.AdxRibbonGroup1)
+        Me.pptRibbon.Controls.Add(Me.pLiteGrp)
         Me.pptRibbon.Id = "adxRibbonTab_1aa6ff4b313d4425bf06264dbc3ba424"
         Me.pptRibbon.Ribbons = AddinExpress.MSO.ADXRibbons.msoRibbonPowerPointPresentation
         '
-        'AdxRibbonGroup1
+        'pLiteGrp
         '
-        Me.AdxRibbonGroup1.Caption = "ClickSOLVE!"
-        Me.AdxRibbonGroup1.Controls.Add(Me.pptMapIt)
-        Me.AdxRibbonGroup1.Controls.Add(Me.pptSearchIt)
-        Me.AdxRibbonGroup1.Controls.Add(Me.pOptionsBut)
-        Me.AdxRibbonGroup1.Controls.Add(Me.pptAboutIt)
-        Me.AdxRibbonGroup1.Id = "adxRibbonGroup_1ee43d19ec4c47ce9c87067163756983"
-        Me.AdxRibbonGroup1.Ribbons = AddinExpress.MSO.ADXRibbons.msoRibbonPowerPointPresentation
+        Me.pLiteGrp.Caption = "ClickSOLVE!"
+        Me.pLiteGrp.Controls.Add(Me.pptMapIt)
+        Me.pLiteGrp.Controls.Add(Me.pptSearchIt)
+        Me.pLiteGrp.Controls.Add(Me.pOptionsBut)
+        Me.pLiteGrp.Controls.Add(Me.pptAboutIt)
+        Me.pLiteGrp.Id = "adxRibbonGroup_1ee43d19ec4c47ce9c87067163756983"
+        Me.pLiteGrp.Ribbons = AddinExpress.MSO.ADXRibbons.msoRibbonPowerPointPresentation
         '
         'pptMapIt
         '
@@ -1824,22 +1824,22 @@ Partial Public Class AddinModule
         '
         Me.pMainMenu.CommandBarName = "Menu Bar"
         Me.pMainMenu.CommandBarTag = "fcab8283-a9d0-4ca3-aeb7-53619d0159e7"
-        Me.pMainMenu.Controls.Add(Me.AdxCommandBarPopup1)
+        Me.pMainMenu.Controls.Add(Me.pMenuBarPopup)
         Me.pMainMenu.SupportedApp = AddinExpress.MSO.ADXOfficeHostApp.ohaPowerPoint
         Me.pMainMenu.SupportedApps = AddinExpress.MSO.ADXOfficeHostApp.ohaPowerPoint
         Me.pMainMenu.UpdateCounter = 6
         '
-        'AdxCommandBarPopup1
+        'pMenuBarPopup
         '
-        Me.AdxCommandBarPopup1.Caption = "IxneMex"
-        Me.AdxCommandBarPopup1.Controls.Add(Me.pmmMapIt)
-        Me.AdxCommandBarPopup1.Controls.Add(Me.pmmSearchIt)
-        Me.AdxCommandBarPopup1.Controls.Add(Me.pmmOptions)
-        Me.AdxCommandBarPopup1.Controls.Add(Me.pmmAbout)
-        Me.AdxCommandBarPopup1.ControlTag = "d7d4b4f7-9a4a-47ea-ae2e-9f02022b0080"
-        Me.AdxCommandBarPopup1.OlExplorerItemTypes = CType(0, AddinExpress.MSO.ADXOlExplorerItemTypes)
-        Me.AdxCommandBarPopup1.OlInspectorItemTypes = CType(0, AddinExpress.MSO.ADXOlInspectorItemTypes)
-        Me.AdxCommandBarPopup1.UpdateCounter = 3
+        Me.pMenuBarPopup.Caption = "IxneMex"
+        Me.pMenuBarPopup.Controls.Add(Me.pmmMapIt)
+        Me.pMenuBarPopup.Controls.Add(Me.pmmSearchIt)
+        Me.pMenuBarPopup.Controls.Add(Me.pmmOptions)
+        Me.pMenuBarPopup.Controls.Add(Me.pmmAbout)
+        Me.pMenuBarPopup.ControlTag = "d7d4b4f7-9a4a-47ea-ae2e-9f02022b0080"
+        Me.pMenuBarPopup.OlExplorerItemTypes = CType(0, AddinExpress.MSO.ADXOlExplorerItemTypes)
+        Me.pMenuBarPopup.OlInspectorItemTypes = CType(0, AddinExpress.MSO.ADXOlInspectorItemTypes)
+        Me.pMenuBarPopup.UpdateCounter = 3
         '
         'pmmMapIt
         '

@@ -90,7 +90,7 @@ Partial Public Class AddinModule
     Friend WithEvents pbSearchIt As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents pbAboutIt As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents pptRibbon As AddinExpress.MSO.ADXRibbonTab
-    Friend WithEvents AdxRibbonGroup1 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents pLiteGrp As AddinExpress.MSO.ADXRibbonGroup
     Friend WithEvents pptMapIt As AddinExpress.MSO.ADXRibbonButton
     Friend WithEvents pptSearchIt As AddinExpress.MSO.ADXRibbonButton
     Friend WithEvents pptAboutIt As AddinExpress.MSO.ADXRibbonButton
@@ -194,7 +194,7 @@ Partial Public Class AddinModule
     Friend WithEvents pptcpMapIt As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents pptcpSearchIt As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents pMainMenu As AddinExpress.MSO.ADXMainMenu
-    Friend WithEvents AdxCommandBarPopup1 As AddinExpress.MSO.ADXCommandBarPopup
+    Friend WithEvents pMenuBarPopup As AddinExpress.MSO.ADXCommandBarPopup
     Friend WithEvents pmmMapIt As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents pmmSearchIt As AddinExpress.MSO.ADXCommandBarButton
     Friend WithEvents pmmAbout As AddinExpress.MSO.ADXCommandBarButton
