@@ -9,7 +9,7 @@ Partial Public Class AddinModule
 
     Public Sub SearchThread()
 
-        Dim myThread As String
+        Dim engine As String
         Dim newBrowserFlag As Boolean = True
         Dim theCount As Integer
         Dim ii As Integer
@@ -18,42 +18,41 @@ Partial Public Class AddinModule
         ' Only the first engine gets a fresh browser process. The rest go through the shell, so
         ' they can land in that same browser.
         For ii = theCount To 1 Step -1
-            myThread = myOptions.mySearchList(ii)
-            GoogleIt(theSearch, myThread, newBrowserFlag)
+            engine = myOptions.mySearchList(ii)
+            GoogleIt(theSearch, engine, newBrowserFlag)
             If newBrowserFlag Then newBrowserFlag = False
 
         Next
     End Sub
     Public Sub MapThread()
 
-        Dim myThread As String
+        Dim engine As String
         Dim newBrowserFlag As Boolean = True
         Dim theCount As Integer
         Dim ii As Integer
         theCount = myOptions.myMapList.Count
 
         For ii = theCount To 1 Step -1
-            myThread = myOptions.myMapList(ii)
-            GoogleMapIt(theAddress, myThread, newBrowserFlag)
+            engine = myOptions.myMapList(ii)
+            GoogleMapIt(theAddress, engine, newBrowserFlag)
             If newBrowserFlag Then newBrowserFlag = False
         Next
     End Sub
-    Public Sub SearchGrp(ByVal a_address As String)
+    Public Sub SearchGrp(ByVal a_search As String)
 
         Try
-            theSearch = a_address
+            theSearch = a_search
             SearchThread()
             ' An empty list still gives one search with the "Default" engine.
             If myOptions.mySearchList.Count = 0 Then
-                GoogleIt(a_address, "Default", False)
+                GoogleIt(a_search, "Default", False)
             End If
         Catch ex As Exception
-            GoogleIt(a_address, "Default", False)
+            GoogleIt(a_search, "Default", False)
             Exit Sub
         End Try
     End Sub
     Public Sub MapGrp(ByVal a_address As String)
-        Dim newBrowserFlag As Boolean = True
         Try
             theAddress = a_address
             MapThread()
@@ -66,73 +65,71 @@ Partial Public Class AddinModule
         End Try
     End Sub
     ' ----------------------------------------------------
-    Sub GoogleIt(ByVal a_address As String, ByVal aEngine As String, ByVal newBrowserFlag As Boolean)
+    Sub GoogleIt(ByVal a_search As String, ByVal aEngine As String, ByVal newBrowserFlag As Boolean)
         ' Every failing step below is skipped, not reported, so a bad browser path or URL fails
         ' silently.
         On Error Resume Next
-        If a_address = "" Then Exit Sub
-        Dim baseString As String
+        If a_search = "" Then Exit Sub
+        Dim url As String
 
-        baseString = "http://www.search-portal.example/cgi-bin/searchit.pl?ver=1.0"
+        url = "http://www.search-portal.example/cgi-bin/searchit.pl?ver=1.0"
         ' Only spaces in the engine name are replaced. The query gets the full filtering below.
         aEngine = aEngine.Replace(" ", "+")
 
-        baseString = baseString & "&engine=" & aEngine & "&searchit="
+        url = url & "&engine=" & aEngine & "&searchit="
         Dim ii As Integer
-        If a_address Is Nothing Then Exit Sub
-        a_address = a_address.Replace(" ", "+")
+        If a_search Is Nothing Then Exit Sub
+        a_search = a_search.Replace(" ", "+")
 
-        a_address = a_address.Replace("""", "+")
-        a_address = a_address.Replace(";", "+")
-        a_address = a_address.Replace("?", "+")
-        a_address = a_address.Replace(":", "+")
+        a_search = a_search.Replace("""", "+")
+        a_search = a_search.Replace(";", "+")
+        a_search = a_search.Replace("?", "+")
+        a_search = a_search.Replace(":", "+")
 
-        a_address = a_address.Replace("@", "+")
-        a_address = a_address.Replace("%", "+")
-        a_address = a_address.Replace("'", "+")
-
-        a_address = a_address.Replace(" ", "+")
+        a_search = a_search.Replace("@", "+")
+        a_search = a_search.Replace("%", "+")
+        a_search = a_search.Replace("'", "+")
 
         ' These ranges leave only ASCII letters, digits and "+" from Chr(0)-Chr(254). For example,
         ' "Main St. #5" becomes "Main+St+++5".
         For ii = 0 To 42
-            a_address = a_address.Replace(Chr(ii), "+"c)
+            a_search = a_search.Replace(Chr(ii), "+"c)
         Next
         For ii = 44 To 47
-            a_address = a_address.Replace(Chr(ii), "+"c)
+            a_search = a_search.Replace(Chr(ii), "+"c)
         Next
         For ii = 58 To 64
-            a_address = a_address.Replace(Chr(ii), "+"c)
+            a_search = a_search.Replace(Chr(ii), "+"c)
         Next
         For ii = 91 To 96
-            a_address = a_address.Replace(Chr(ii), "+"c)
+            a_search = a_search.Replace(Chr(ii), "+"c)
         Next
         For ii = 123 To 254
-            a_address = a_address.Replace(Chr(ii), "+"c)
+            a_search = a_search.Replace(Chr(ii), "+"c)
         Next
-        baseString = baseString & a_address
+        url = url & a_search
 
         If newBrowserFlag Then
-            Dim myProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
-            Dim myBrowser As String
-            myBrowser = getBrowserName()
-            myProcess.StartInfo.FileName = myBrowser
-            myProcess.StartInfo.Arguments = baseString
-            myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            Dim browserProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
+            Dim browserPath As String
+            browserPath = getBrowserName()
+            browserProcess.StartInfo.FileName = browserPath
+            browserProcess.StartInfo.Arguments = url
+            browserProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
 
-            Dim b As Boolean = myProcess.Start()
+            Dim started As Boolean = browserProcess.Start()
 
             ' Waiting up to 20 s for input idle, then 1.5 s more, gives the browser time to start
             ' before the next URL is handed to the shell.
-            If b Then
-                myProcess.EnableRaisingEvents = True
-                myProcess.WaitForInputIdle(20000)
+            If started Then
+                browserProcess.EnableRaisingEvents = True
+                browserProcess.WaitForInputIdle(20000)
                 Threading.Thread.Sleep(1500)
             End If
-            myProcess.Dispose()
+            browserProcess.Dispose()
         Else
 
-            System.Diagnostics.Process.Start(baseString).Dispose()
+            System.Diagnostics.Process.Start(url).Dispose()
             Threading.Thread.Sleep(1000)
         End If
 

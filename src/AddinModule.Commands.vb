@@ -106,7 +106,6 @@ Partial Public Class AddinModule
         ' final message appears even if some sheets failed.
         On Error Resume Next
         Dim ws As Excel.Worksheet
-        Dim response As Integer
         With ExcelApp
             For Each ws In .ActiveWorkbook.Sheets
                 ws.Visible = Excel.XlSheetVisibility.xlSheetVisible
@@ -114,7 +113,7 @@ Partial Public Class AddinModule
                 ws.Columns.Hidden = False
             Next
         End With
-        response = MsgBox("Unhide All Rows/Columns/Worksheets Complete.", MsgBoxStyle.OkOnly, "Unfreeze Sheets")
+        MsgBox("Unhide All Rows/Columns/Worksheets Complete.", MsgBoxStyle.OkOnly, "Unfreeze Sheets")
     End Sub
 
     Private Sub eUnFreezeAllBut_OnClick(ByVal sender As System.Object, ByVal control As IRibbonControl, ByVal pressed As Boolean) Handles eUnFreezeAllBut.OnClick
@@ -602,7 +601,6 @@ Partial Public Class AddinModule
         Dim ws As Excel.Worksheet
         Dim win As Excel.Window
         Dim sheetCount As Integer = 0
-        Dim response As Integer
         With ExcelApp
             For Each ws In .ActiveWorkbook.Worksheets
                 ' FreezePanes belongs to a window and acts on the sheet that window shows.
@@ -618,7 +616,7 @@ Partial Public Class AddinModule
         End With
         ' Str reserves a leading space for the sign, so 3 sheets shows as "Unfreeze ( 3)
         ' Worksheets Complete."
-        response = MsgBox("Unfreeze (" & Str(sheetCount) & ") Worksheets Complete.", MsgBoxStyle.OkOnly, "Unfreeze Sheets")
+        MsgBox("Unfreeze (" & Str(sheetCount) & ") Worksheets Complete.", MsgBoxStyle.OkOnly, "Unfreeze Sheets")
     End Sub
 
     Public Sub GoogleMapIt(ByVal a_address As String, ByVal aEngine As String, ByVal newBrowserFlag As Boolean)
