@@ -1,7 +1,7 @@
 Imports System.ComponentModel    'for the BackgroundWorker
 
 ''' <summary>
-''' Modal dialog that reads a start cell, an end cell and the fill options, then hands the fill to a
+''' Dialog that reads a start cell, an end cell and the fill options, then hands the fill to a
 ''' BusyBox, which runs it with a BackgroundWorker.
 ''' </summary>
 Public Class FillDialog
@@ -74,16 +74,16 @@ Public Class FillDialog
         myExcel = theApp
         If Not (myExcel Is Nothing) Then
             With myExcel
-                Dim myClearRange As Excel.Range = .Selection
-                Dim mRow, mSRow, mScol, mCol As Long
-                mSRow = myClearRange.Rows(1).row
-                mRow = myClearRange.Rows(myClearRange.Rows.Count).row
-                mScol = myClearRange.Columns(1).Column
-                mCol = myClearRange.Columns(myClearRange.Columns.Count).Column
+                Dim selRange As Excel.Range = .Selection
+                Dim firstRow, lastRow, firstCol, lastCol As Long
+                firstRow = selRange.Rows(1).row
+                lastRow = selRange.Rows(selRange.Rows.Count).row
+                firstCol = selRange.Columns(1).Column
+                lastCol = selRange.Columns(selRange.Columns.Count).Column
                 ' Str puts a leading space before positive numbers (Str(5) is " 5"), which Trim
                 ' removes.
-                StartCell.Text = GetExcelColumn(mScol) & Trim(Str(mSRow))
-                EndCell.Text = GetExcelColumn(mCol) & Trim(Str(mRow))
+                StartCell.Text = GetExcelColumn(firstCol) & Trim(Str(firstRow))
+                EndCell.Text = GetExcelColumn(lastCol) & Trim(Str(lastRow))
             End With
         End If
     End Sub
@@ -91,21 +91,19 @@ Public Class FillDialog
     Public Function fillRows(ByVal worker As BackgroundWorker) As Boolean
         Dim range1 As Excel.Range
         Dim sheet1 As Excel.Worksheet
-        Dim wkb As Excel.Workbook
-        Dim firstColumn, lastColumn As Integer
+        Dim firstRow, lastRow As Integer
         With myExcel
-            wkb = .ActiveWorkbook
             sheet1 = .ActiveWorkbook.ActiveSheet
             range1 = sheet1.Range(fromCell, toCell)
         End With
         Dim i, j, x As Integer
-        firstColumn = 1
-        lastColumn = range1.Rows.Count
+        firstRow = 1
+        lastRow = range1.Rows.Count
 
         x = 1
         If myDirection = True Then
-            lastColumn = 1
-            firstColumn = range1.Rows.Count : x = -1
+            lastRow = 1
+            firstRow = range1.Rows.Count : x = -1
         End If
         ' A failing statement is skipped and the next one runs. An empty cell's Value is Nothing,
         ' so ToString throws in the If test and execution carries on inside the Then branch.
@@ -115,7 +113,7 @@ Public Class FillDialog
             If myValueTypePrev = False Then
                 prevRange.Value = myValue
             End If
-            For i = firstColumn To lastColumn Step x
+            For i = firstRow To lastRow Step x
                 If range1.Cells(i, j).value.ToString() = "" Then
                     range1.Cells(i, j).value = prevRange.Value
                     If myValueTypePrevC = True Then
@@ -132,7 +130,7 @@ Public Class FillDialog
                 If worker.CancellationPending Then
                     Return True
                 Else
-                    worker.ReportProgress(CInt(((j - 1) * range1.Rows.Count + Math.Abs(i - firstColumn) + 1) / (range1.Columns.Count * range1.Rows.Count) * 100))
+                    worker.ReportProgress(CInt(((j - 1) * range1.Rows.Count + Math.Abs(i - firstRow) + 1) / (range1.Columns.Count * range1.Rows.Count) * 100))
                 End If
 
             Next i
@@ -145,21 +143,19 @@ Public Class FillDialog
     Public Function fillCols(ByVal worker As BackgroundWorker) As Boolean
         Dim range1 As Excel.Range
         Dim sheet1 As Excel.Worksheet
-        Dim wkb As Excel.Workbook
-        Dim firstRow, lastRow As Integer
+        Dim firstColumn, lastColumn As Integer
         With myExcel
-            wkb = .ActiveWorkbook
             sheet1 = .ActiveWorkbook.ActiveSheet
             range1 = sheet1.Range(fromCell, toCell)
         End With
         Dim i, j, x As Integer
-        firstRow = 1
-        lastRow = range1.Columns.Count
+        firstColumn = 1
+        lastColumn = range1.Columns.Count
 
         x = 1
         If myDirection = True Then
-            lastRow = 1
-            firstRow = range1.Columns.Count : x = -1
+            lastColumn = 1
+            firstColumn = range1.Columns.Count : x = -1
         End If
         Dim prevVal As String = ""
         On Error Resume Next
@@ -172,7 +168,7 @@ Public Class FillDialog
                 prevVal = myValue 'use custom value as previous one
             End If
 
-            For j = firstRow To lastRow Step x
+            For j = firstColumn To lastColumn Step x
 
                 If range1.Cells(i, j).value.ToString() = "" Then
                     range1.Cells(i, j).value = prevVal
@@ -189,7 +185,7 @@ Public Class FillDialog
                 If worker.CancellationPending Then
                     Return True
                 Else
-                    worker.ReportProgress(CInt(((i - 1) * range1.Columns.Count + Math.Abs(j - firstRow) + 1) / (range1.Columns.Count * range1.Rows.Count) * 100))
+                    worker.ReportProgress(CInt(((i - 1) * range1.Columns.Count + Math.Abs(j - firstColumn) + 1) / (range1.Columns.Count * range1.Rows.Count) * 100))
                 End If
 
             Next j
