@@ -49,7 +49,7 @@ Public Class HideRowsDialog
         Dim aRow As DataGridViewRow
         myExcel = theApp
         Dim n As Integer
-        Dim ColIndex, EqIndex, andIndex, ActiveIndex As Integer
+        Dim ColIndex, ValIndex, EqIndex, ActiveIndex As Integer
         If myExcel Is Nothing Then
             Exit Sub
         End If
@@ -70,9 +70,9 @@ Public Class HideRowsDialog
                 ActiveIndex = EvalData.Columns.Item("myActive").Index
                 ColIndex = EvalData.Columns.Item("myColumn").Index
 
-                EqIndex = EvalData.Columns.Item("Val").Index
-                andIndex = EvalData.Columns.Item("Eq").Index
-                Dim myAndIndex As Integer = EvalData.Columns.Item("AndNext").Index
+                ValIndex = EvalData.Columns.Item("Val").Index
+                EqIndex = EvalData.Columns.Item("Eq").Index
+                Dim AndIndex As Integer = EvalData.Columns.Item("AndNext").Index
 
                 For i As Integer = 1 To n
 
@@ -80,9 +80,9 @@ Public Class HideRowsDialog
                     aCol = .Columns(i)
                     aRow.Cells(ActiveIndex).Value = True
                     aRow.Cells(ColIndex).Value = GetExcelColumn(aCol.Column)
-                    aRow.Cells(andIndex).Value = "="
-                    aRow.Cells(EqIndex).Value = 0
-                    aRow.Cells(myAndIndex).Value = "AND"
+                    aRow.Cells(EqIndex).Value = "="
+                    aRow.Cells(ValIndex).Value = 0
+                    aRow.Cells(AndIndex).Value = "AND"
 
                 Next
             End With
@@ -91,17 +91,17 @@ Public Class HideRowsDialog
     End Sub
     Public Function GetExcelColumn(ByVal iCellNo As Integer) As String
 
-        Dim iColumn As Integer, iRow As Integer
+        Dim iColumn As Integer, iCol As Integer
 
         ' Example: 28 gives 1 and 2, so "AB"; 52 gives 2 and 0, adjusted to 1 and 26, so "AZ". Two
         ' letters reach column 702, "ZZ".
         If iCellNo < 27 Then Return Chr(iCellNo + 64)
 
         iColumn = iCellNo \ 26
-        iRow = iCellNo Mod 26
-        If iRow = 0 Then iRow = 26 : iColumn -= 1 'If modulus 26 is zero then subtract 1 from the divided by 
+        iCol = iCellNo Mod 26
+        If iCol = 0 Then iCol = 26 : iColumn -= 1 'Decrement for Z column remainder.
 
-        Return Chr(iColumn + 64) & Chr(iRow + 64)
+        Return Chr(iColumn + 64) & Chr(iCol + 64)
     End Function
 
     ''' <summary>
@@ -121,17 +121,15 @@ Public Class HideRowsDialog
     Public Function buildEq(ByVal aRow As DataGridViewRow, ByVal rowIdx As Integer) As String
 
         Dim sCellVal, sCol, sEq As String
-        Dim ColIndex, EqIndex, andIndex, ActiveIndex As Integer
+        Dim ColIndex, ValIndex, EqIndex, ActiveIndex As Integer
         Dim IsActive As Boolean
 
         buildEq = ""
         ActiveIndex = EvalData.Columns.Item("myActive").Index
         ColIndex = EvalData.Columns.Item("myColumn").Index
 
-        EqIndex = EvalData.Columns.Item("Val").Index
-        andIndex = EvalData.Columns.Item("Eq").Index
-
-        Dim myAndIndex As Integer = EvalData.Columns.Item("AndNext").Index
+        ValIndex = EvalData.Columns.Item("Val").Index
+        EqIndex = EvalData.Columns.Item("Eq").Index
 
         ' An empty checkbox cell, as on the new-row line, converts to False and yields "".
         IsActive = aRow.Cells(ActiveIndex).Value
@@ -146,10 +144,10 @@ Public Class HideRowsDialog
             Dim xlSheet As Excel.Worksheet
             xlSheet = myExcel.ActiveSheet
             sCellVal = xlSheet.Cells(rowIdx, sCol).Value
-            sEq = aRow.Cells(andIndex).Value
+            sEq = aRow.Cells(EqIndex).Value
             buildEq += sEq
             buildEq += " "
-            Dim myVal As String = getMyVal(aRow.Cells(EqIndex).Value)
+            Dim myVal As String = getMyVal(aRow.Cells(ValIndex).Value)
             Select Case sEq
 
                 Case "CONTAINS"
@@ -179,37 +177,31 @@ Public Class HideRowsDialog
 
         Dim aRow As DataGridViewRow
         Dim sAnd As String
-        Dim cols As String
+        Dim formula As String
         Dim include, bCurrCol As Boolean
 
-        Dim ActiveIndex As Integer = EvalData.Columns.Item("myActive").Index
-        Dim ColIndex As Integer = EvalData.Columns.Item("myColumn").Index
-
-        Dim ValIndex As Integer = EvalData.Columns.Item("Val").Index
-        Dim sEqIndex As Integer = EvalData.Columns.Item("Eq").Index
-
-        Dim myAndIndex As Integer = EvalData.Columns.Item("AndNext").Index
+        Dim AndIndex As Integer = EvalData.Columns.Item("AndNext").Index
         Dim xlRange As Excel.Range
 
         With myExcel
-            Dim myStartCell, myEndCell, myCellIdx As Integer
-            myStartCell = StartRow.Text
-            myEndCell = EndRow.Text
+            Dim firstRow, lastRow, rowIdx As Integer
+            firstRow = StartRow.Text
+            lastRow = EndRow.Text
             ' If Start is greater than End, nothing is hidden and True is still returned.
-            For myCellIdx = myStartCell To myEndCell
+            For rowIdx = firstRow To lastRow
 
-                xlRange = .Rows(myCellIdx)
+                xlRange = .Rows(rowIdx)
                 ' Each row starts with True and AND, so the first active condition alone sets the
                 ' result.
                 sAnd = "AND"
                 include = True
                 For Each aRow In EvalData.Rows
 
-                    cols = buildEq(aRow, myCellIdx)
-                    If cols <> "" Then
+                    formula = buildEq(aRow, rowIdx)
+                    If formula <> "" Then
 
                         ' An error value, from the formula or a cell it reads, is not True.
-                        Dim result As Object = .ActiveSheet.Evaluate(cols)
+                        Dim result As Object = .ActiveSheet.Evaluate(formula)
                         bCurrCol = TypeOf result Is Boolean AndAlso result
                         ' Conditions fold left to right with no precedence, so A OR B AND C means
                         ' (A OR B) AND C.
@@ -229,7 +221,7 @@ Public Class HideRowsDialog
                     End If
                     ' This also runs for inactive rows, so an inactive row's joiner replaces the
                     ' previous one.
-                    sAnd = aRow.Cells(myAndIndex).Value
+                    sAnd = aRow.Cells(AndIndex).Value
                     If sAnd = "" Then
                         sAnd = "AND"
                     End If
@@ -237,7 +229,7 @@ Public Class HideRowsDialog
                 ' A row that fails the test is unhidden, not just left alone.
                 xlRange.Hidden = include
                 ' With Start 1 and End 10, row 5 reports 50.
-                worker.ReportProgress(Math.Min(100, (myCellIdx - myStartCell + 1) / (myEndCell - myStartCell + 1) * 100))
+                worker.ReportProgress(Math.Min(100, (rowIdx - firstRow + 1) / (lastRow - firstRow + 1) * 100))
             Next
         End With
 
