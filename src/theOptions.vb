@@ -62,11 +62,9 @@ Public NotInheritable Class theOptions
             Dim request As System.Net.HttpWebRequest
             Dim response As System.Net.WebResponse
             Dim reader As System.IO.StreamReader
-            Dim address As String
 
             request = CType(System.Net.WebRequest.Create("http://" & filename), System.Net.HttpWebRequest)
             response = request.GetResponse()
-            address = ""
 
 
             ' Open the stream using a StreamReader for easy access.
@@ -132,14 +130,8 @@ Public NotInheritable Class theOptions
 
     End Sub
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub theOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set Options
-        Dim applicationTitle As String
-        If My.Application.Info.Title <> "" Then
-            applicationTitle = My.Application.Info.Title
-        Else
-            applicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
-        End If
         setCollectionListBox(mySearchList, mySearchListBox)
         setCollectionListBox(myMapList, myMapListBox)
     End Sub
