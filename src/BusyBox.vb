@@ -3,8 +3,8 @@ Public Class BusyBox
     ''' The delegate runs on a worker thread. It must report progress and check CancellationPending
     ''' through the worker it is given.
     ''' </summary>
-    Delegate Function afunc(ByVal worker As System.ComponentModel.BackgroundWorker) As Boolean
-    Dim myfunc As afunc
+    Delegate Function BusyProcess(ByVal worker As System.ComponentModel.BackgroundWorker) As Boolean
+    Dim myProcess As BusyProcess
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.DialogResult = DialogResult.OK
         Me.Close()
@@ -16,11 +16,11 @@ Public Class BusyBox
     End Sub
 
     Private Sub backgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles backgroundWorker1.DoWork
-        e.Result = myfunc(backgroundWorker1)
+        e.Result = myProcess(backgroundWorker1)
 
     End Sub
-    Public Sub addProcess(ByVal a_process As afunc)
-        myfunc = a_process
+    Public Sub addProcess(ByVal a_process As BusyProcess)
+        myProcess = a_process
         ' RunWorkerAsync throws if the worker is still busy, so each BusyBox runs one process at a
         ' time.
         backgroundWorker1.RunWorkerAsync(a_process)
